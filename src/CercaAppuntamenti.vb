@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 
 Public Class CercaAppuntamenti
 
-    Private _itemCliente As ItemCliente
+    Private _itemCliente As Clienti
 
     ''' <summary>
     ''' Rows are cleared first so each search replaces the previous results instead of adding to

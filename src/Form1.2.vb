@@ -40,7 +40,7 @@ Partial Public Class Form1
         My.Settings.ViewOnlyWorkHours = BarToggleViewOnlyWorkHours.Checked
     End Sub
 
-    Private Sub SwitchShowWorkTimeOnlyItem1_CheckedChanged(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub SwitchShowWorkTimeOnlyItem1_CheckedChanged(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles SwitchShowWorkTimeOnlyItem1.CheckedChanged
         Dim switchItem As DevExpress.XtraBars.BarCheckItem = TryCast(SwitchShowWorkTimeOnlyItem1, DevExpress.XtraBars.BarCheckItem)
 
         ' Checked applies the stored working hours to the day, full week and work week views.
@@ -84,7 +84,7 @@ Partial Public Class Form1
         SharedClass.ConfigDB()
     End Sub
 
-    Private Sub SchedulerControl_ActiveViewChanged(sender As Object, e As EventArgs)
+    Private Sub SchedulerControl_ActiveViewChanged(sender As Object, e As EventArgs) Handles SchedulerControl.ActiveViewChanged
 
 
         ' The switch is reset from the stored setting on every view change, so the persisted
@@ -96,7 +96,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub SchedulerControl_AppointmentViewInfoCustomizing(sender As Object, e As AppointmentViewInfoCustomizingEventArgs)
+    Private Sub SchedulerControl_AppointmentViewInfoCustomizing(sender As Object, e As AppointmentViewInfoCustomizingEventArgs) Handles SchedulerControl.AppointmentViewInfoCustomizing
 
 
         ' The tooltip is only added when the appointment shows no text. {0:g} formats the start as
@@ -107,7 +107,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub SchedulerControl_CustomizeAppointmentFlyout(sender As Object, e As CustomizeAppointmentFlyoutEventArgs)
+    Private Sub SchedulerControl_CustomizeAppointmentFlyout(sender As Object, e As CustomizeAppointmentFlyoutEventArgs) Handles SchedulerControl.CustomizeAppointmentFlyout
         Try
 
 

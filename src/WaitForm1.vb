@@ -1,0 +1,5 @@
+''' <summary>
+''' Shown by Attivazione through SplashScreenManager while the activation request runs.
+''' </summary>
+Public Class WaitForm1
+End Class
