@@ -18,6 +18,15 @@ Namespace My
             End Get
         End Property
 
+        'Mono saves a setting that still has its default value as an empty value: such a value is set
+        'to itself first, so that its own value is saved.
+        Public Overrides Sub Save()
+            For Each setting As Global.System.Configuration.SettingsPropertyValue In Me.PropertyValues
+                If setting.UsingDefaultValue Then setting.PropertyValue = setting.PropertyValue
+            Next
+            MyBase.Save()
+        End Sub
+
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("False")>  _

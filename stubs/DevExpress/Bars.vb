@@ -363,13 +363,22 @@ Namespace DevExpress.XtraBars.Ribbon
                 If Not page.Visible Then Continue For
                 Dim strip As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .WrapContents = False, .AutoScroll = True}
                 For Each group In page.Groups
-                    Dim box As New GroupBox With {.Text = group.Text, .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
-                    Dim flow As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .FlowDirection = FlowDirection.TopDown, .AutoSize = True,
-                        .AutoSizeMode = AutoSizeMode.GrowAndShrink, .MaximumSize = New Size(0, 84)}
+                    ' The items stand in columns of three, as in a ribbon group.
+                    Dim box As New GroupBox With {.Text = group.Text}
+                    Dim x = 6, y = 18, columnWidth = 0
                     For Each item In group.ItemLinks
-                        flow.Controls.Add(CreateItemControl(item))
+                        Dim shown = CreateItemControl(item)
+                        If y > 18 AndAlso y + shown.PreferredSize.Height > 100 Then
+                            x += columnWidth + 4
+                            y = 18
+                            columnWidth = 0
+                        End If
+                        shown.Location = New Point(x, y)
+                        box.Controls.Add(shown)
+                        y += shown.PreferredSize.Height + 2
+                        columnWidth = Math.Max(columnWidth, shown.PreferredSize.Width)
                     Next
-                    box.Controls.Add(flow)
+                    box.Size = New Size(Math.Max(x + columnWidth + 6, 80), 106)
                     strip.Controls.Add(box)
                 Next
                 Dim tab As New TabPage(page.Text)

@@ -292,7 +292,7 @@ Namespace DevExpress.XtraScheduler
             renderPending = False
             Dim view = TimeView
             Dim days = VisibleDays()
-            header.Text = $"{_viewType} view: {_start:d}" &
+            header.Text = $"{_viewType} view: {days.FirstOrDefault():d}" &
                 If(days.Count > 1, $" - {days.Last():d}", "") &
                 If(view Is Nothing, "", $"   |   Time scale: {view.TimeScale.TotalMinutes} min   |   Work time: {view.WorkTime.Start:hh\:mm} - {view.WorkTime.End:hh\:mm}") &
                 If(_groupType = SchedulerGroupType.None, "", $"   |   Grouped by {_groupType}")
@@ -423,35 +423,58 @@ Namespace DevExpress.XtraScheduler
         End Sub
     End Class
 
-    ''' <summary>A month calendar that moves the scheduler's Start to the chosen day.</summary>
+    ''' <summary>A month of day buttons that moves the scheduler's Start to the chosen day.</summary>
     Public Class DateNavigator
         Inherits Control
         Implements ISupportInitialize
-        Private WithEvents Calendar As New MonthCalendar With {.MaxSelectionCount = 1}
+        Private ReadOnly title As New Label With {.Dock = DockStyle.Top, .Height = 24, .TextAlign = ContentAlignment.MiddleCenter}
+        Private ReadOnly days As New Panel With {.Dock = DockStyle.Top, .Height = 172}
+        Private month As Date = New Date(Date.Today.Year, Date.Today.Month, 1)
         Public ReadOnly Property CalendarAppearance As New DateNavigatorAppearance
         Public ReadOnly Property CalendarTimeProperties As New RepositoryItemTimeEdit
         Public Property SchedulerControl As SchedulerControl
+        Public Property FirstDayOfWeek As DayOfWeek = DayOfWeek.Monday
 
         Public Sub New()
-            Controls.Add(Calendar)
+            For Each direction In {-1, 1}
+                Dim move As New Button With {.Text = If(direction < 0, "<", ">"), .Width = 28, .Dock = If(direction < 0, DockStyle.Left, DockStyle.Right)}
+                AddHandler move.Click, Sub() ShowMonth(month.AddMonths(direction))
+                title.Controls.Add(move)
+            Next
+            Controls.Add(days)
+            Controls.Add(title)
+            ShowMonth(month)
         End Sub
 
-        Public Property FirstDayOfWeek As DayOfWeek
-            Get
-                Return CType((CInt(Calendar.FirstDayOfWeek) + 1) Mod 7, DayOfWeek)
-            End Get
-            Set(value As DayOfWeek)
-                Calendar.FirstDayOfWeek = CType((CInt(value) + 6) Mod 7, Day)
-            End Set
-        End Property
+        ' Mono sizes a SplitContainer's panels late, so the splitter may leave this calendar less room than
+        ' it needs: it asks for that room when it is shown.
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            Dim split = TryCast(Parent?.Parent, SplitContainer)
+            If split IsNot Nothing AndAlso split.SplitterDistance < 200 Then split.SplitterDistance = 200
+        End Sub
 
-        Private Sub Calendar_DateSelected(sender As Object, e As DateRangeEventArgs) Handles Calendar.DateSelected
-            If SchedulerControl IsNot Nothing Then SchedulerControl.Start = e.Start
+        Private Sub ShowMonth(first As Date)
+            month = first
+            title.Text = first.ToString("MMMM yyyy")
+            days.Controls.Clear()
+            Dim start = first.AddDays(-((CInt(first.DayOfWeek) - CInt(FirstDayOfWeek) + 7) Mod 7))
+            For i = 0 To 6
+                days.Controls.Add(New Label With {.Text = start.AddDays(i).ToString("ddd").Substring(0, 2), .Location = New Point(4 + 29 * i, 2), .Size = New Size(28, 16)})
+            Next
+            For i = 0 To 41
+                Dim day = start.AddDays(i)
+                Dim button As New Button With {.Text = CStr(day.Day), .Location = New Point(2 + 29 * (i Mod 7), 20 + 25 * (i \ 7)),
+                    .Size = New Size(28, 24), .FlatStyle = FlatStyle.Flat, .Enabled = day.Month = first.Month}
+                AddHandler button.Click, Sub() If SchedulerControl IsNot Nothing Then SchedulerControl.Start = day
+                days.Controls.Add(button)
+            Next
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            ShowMonth(month)
         End Sub
     End Class
 
