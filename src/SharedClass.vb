@@ -55,7 +55,13 @@ Public Class SharedClass
     End Sub
 
     Public Shared Sub ConfigCustomReport()
-        Throw New NotImplementedException()
+        Using Dialogo As New OpenFileDialog With {.Title = "Custom Report",
+            .Filter = "Modello di report (*.repx)|*.repx|Tutti i file (*.*)|*.*"}
+            If Dialogo.ShowDialog() <> DialogResult.OK Then Return
+            My.Settings.CustomReportPath = Dialogo.FileName
+            My.Settings.Save()
+            MsgBox("Il modello " & Dialogo.FileName & " sarà usato per la stampa del calendario.", MsgBoxStyle.Information, InfoLicenza.SoftwareName)
+        End Using
     End Sub
 
 End Class
