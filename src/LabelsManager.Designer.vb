@@ -197,6 +197,8 @@ Partial Class LabelsManager
         'LabelDataGridView
         '
         Me.LabelDataGridView.AllowUserToOrderColumns = True
+        'Mono's DataGridView loses the rows loaded in Load while it shows a new-row line: rows are added with Aggiungi nuovo.
+        Me.LabelDataGridView.AllowUserToAddRows = False
         Me.LabelDataGridView.AutoGenerateColumns = False
         Me.LabelDataGridView.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.LabelDataGridView.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3})

@@ -191,6 +191,8 @@ Partial Class ResourcesManager
         '
         'ResourcesDataGridView
         '
+        'Mono's DataGridView loses the rows loaded in Load while it shows a new-row line: rows are added with Aggiungi nuovo.
+        Me.ResourcesDataGridView.AllowUserToAddRows = False
         Me.ResourcesDataGridView.AutoGenerateColumns = False
         Me.ResourcesDataGridView.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.ResourcesDataGridView.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn4, Me.DataGridViewImageColumn1})

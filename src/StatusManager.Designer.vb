@@ -197,6 +197,8 @@ Partial Class StatusManager
         'StatusDataGridView
         '
         Me.StatusDataGridView.AllowUserToOrderColumns = True
+        'Mono's DataGridView loses the rows loaded in Load while it shows a new-row line: rows are added with Aggiungi nuovo.
+        Me.StatusDataGridView.AllowUserToAddRows = False
         Me.StatusDataGridView.AutoGenerateColumns = False
         Me.StatusDataGridView.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.StatusDataGridView.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3})

@@ -23,7 +23,7 @@ CREATE INDEX AppointmentsStartDate ON Appointments (StartDate);
 
 CREATE TABLE Resources (
     ID INTEGER PRIMARY KEY AUTOINCREMENT,
-    ResourceID INTEGER DEFAULT 0,
+    ResourceID TEXT DEFAULT '',
     ResourceName TEXT DEFAULT '',
     Color INTEGER DEFAULT 0,
     Picture BLOB

@@ -15,7 +15,7 @@ Partial Public Class iPlanningDBDataSet
                  "Status", GetType(Integer), "Label", GetType(Integer), "ResourceIDs", GetType(String), "ReminderInfo", GetType(String),
                  "RecurrenceInfo", GetType(String), "TimeZoneId", GetType(String), "Abitazione", GetType(String),
                  "AltroContatto", GetType(String), "Cellulare", GetType(String), "Promemoria", GetType(String))
-        AddTable("Resources", "ID", GetType(Integer), "ResourceID", GetType(Integer), "ResourceName", GetType(String),
+        AddTable("Resources", "ID", GetType(Integer), "ResourceID", GetType(String), "ResourceName", GetType(String),
                  "Color", GetType(Integer), "Picture", GetType(Byte()))
         AddTable("Label", "id", GetType(Integer), "Descrizione", GetType(String), "Colore", GetType(String))
         AddTable("Status", "ID", GetType(Integer), "DescrizioneStatus", GetType(String), "Colore", GetType(String))

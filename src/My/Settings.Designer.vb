@@ -18,6 +18,15 @@ Namespace My
             End Get
         End Property
 
+        'Mono's Upgrade, with no earlier version to take values from, saves every setting not yet saved as an
+        'empty value, which a string setting then keeps: such a setting gets its default back.
+        Public Overrides Sub Upgrade()
+            MyBase.Upgrade()
+            For Each setting As Global.System.Configuration.SettingsProperty In Me.Properties
+                If setting.PropertyType Is GetType(String) AndAlso CStr(Me(setting.Name)) = "" Then Me(setting.Name) = setting.DefaultValue
+            Next
+        End Sub
+
         'Mono saves a setting that still has its default value as an empty value: such a value is set
         'to itself first, so that its own value is saved.
         Public Overrides Sub Save()

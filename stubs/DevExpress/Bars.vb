@@ -392,8 +392,8 @@ Namespace DevExpress.XtraBars.Ribbon
             Dim edit = TryCast(item, BarEditItem)
             Dim check = TryCast(item, BarCheckItem)
             If edit IsNot Nothing AndAlso (TypeOf edit.Edit Is RepositoryItemComboBox OrElse TypeOf edit.Edit Is RepositoryItemTimeEdit) Then
-                Dim panel As New FlowLayoutPanel With {.AutoSize = True, .WrapContents = False, .Margin = New Padding(0)}
-                panel.Controls.Add(New Label With {.Text = item.Caption, .AutoSize = True, .Anchor = AnchorStyles.Left})
+                Dim caption As New Label With {.Text = item.Caption, .AutoSize = True, .Location = New Point(0, 4)}
+                Dim panel As New Panel
                 Dim combo = TryCast(edit.Edit, RepositoryItemComboBox)
                 Dim box As Control
                 If combo IsNot Nothing Then
@@ -409,15 +409,18 @@ Namespace DevExpress.XtraBars.Ribbon
                     Dim show = Sub()
                                    syncing = True
                                    If TypeOf edit.EditValue Is TimeSpan Then time.Value = Date.Today + CType(edit.EditValue, TimeSpan)
-                                   If TypeOf edit.EditValue Is Date Then time.Value = Date.Today + CDate(edit.EditValue).TimeOfDay
+                                   If TypeOf edit.EditValue Is String Then time.Value = Date.Today + CDate(edit.EditValue).TimeOfDay
                                    syncing = False
                                End Sub
                     show()
-                    AddHandler time.ValueChanged, Sub() If Not syncing Then edit.SetEditValue(time.Value)
+                    ' The time goes out as text, which both a Date and a bound TimeSpan setting take.
+                    AddHandler time.ValueChanged, Sub() If Not syncing Then edit.SetEditValue(time.Value.ToString("HH:mm"))
                     AddHandler edit.PropertyChanged, Sub() show()
                     box = time
                 End If
-                panel.Controls.Add(box)
+                box.Location = New Point(caption.PreferredWidth + 4, 0)
+                panel.Controls.AddRange({caption, box})
+                panel.Size = New Size(box.Right, box.Height)
                 shown = panel
             ElseIf check IsNot Nothing Then
                 Dim button As New CheckBox With {.Appearance = Appearance.Button, .AutoCheck = False, .AutoSize = True, .Checked = check.Checked}
@@ -426,7 +429,7 @@ Namespace DevExpress.XtraBars.Ribbon
             Else
                 shown = New Button With {.AutoSize = True}
             End If
-            If Not TypeOf shown Is FlowLayoutPanel Then
+            If Not TypeOf shown Is Panel Then
                 shown.Text = item.Caption
                 AddHandler shown.Click, Sub() item.PerformClick()
             End If

@@ -49,6 +49,8 @@ Module Program
             Dim bytes As Byte() = New UTF8Encoding(False).GetBytes(New XElement(Soap + "Envelope", New XAttribute(XNamespace.Xmlns + "soap", Soap), New XElement(Soap + "Body", reply)).ToString(SaveOptions.DisableFormatting))
             ctx.Response.StatusCode = status
             ctx.Response.ContentType = "text/xml; charset=utf-8"
+            ctx.Response.ContentLength64 = bytes.Length
+            ctx.Response.KeepAlive = False
             ctx.Response.OutputStream.Write(bytes, 0, bytes.Length)
             ctx.Response.Close()
         Loop
