@@ -62,6 +62,7 @@ Public Class LicenceTests
                     Dim ended = trial.Item2 <> 79
                     Assert.Equal(Not ended, main.SchedulerControl.Enabled)
                     Assert.Equal(Not ended, main.BarButtonSms.Enabled)
+                    Assert.Equal(Not ended, main.NewAppointmentItem1.Enabled)
                     Assert.Equal(ended, main.LabelNomeSoftware.Text.EndsWith("E'necessario acquistare una licenza d'uso"))
                     Assert.Equal(ended, dialogs.Messages.Any(Function(m) m.StartsWith("La versione di prova è terminata.")))
                 End Using

@@ -41,7 +41,8 @@ Namespace DevExpress.XtraSplashScreen
             current = CType(Activator.CreateInstance(formType), Form)
             current.StartPosition = FormStartPosition.CenterScreen
             current.Show()
-            current.Refresh()
+            ' The caller goes on at once on this thread: the form is drawn now.
+            Application.DoEvents()
         End Sub
 
         Public Shared Sub CloseForm()

@@ -161,6 +161,7 @@ Namespace DevExpress.XtraScheduler
         Public Event EditAppointmentFormShowing As AppointmentFormEventHandler
         Public Event RemindersFormShowing As RemindersFormEventHandler
         Public Event ActiveViewChanged As EventHandler
+        Friend Event GroupTypeChanged As EventHandler
         Public Event AppointmentViewInfoCustomizing As AppointmentViewInfoCustomizingEventHandler
         Public Event CustomizeAppointmentFlyout As CustomizeAppointmentFlyoutEventHandler
 
@@ -236,6 +237,7 @@ Namespace DevExpress.XtraScheduler
             Set(value As SchedulerGroupType)
                 _groupType = value
                 RequestRender()
+                RaiseEvent GroupTypeChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -551,10 +553,14 @@ Namespace DevExpress.XtraScheduler.UI
                 AddHandler item.CheckedChanged, AddressOf OnWorkTimeOnlyChanged
             Next
             AddHandler Control.ActiveViewChanged, Sub() ShowChecks()
+            AddHandler Control.GroupTypeChanged, Sub() ShowChecks()
+            ' A disabled control (an ended trial, for one) takes no command from its items.
+            AddHandler Control.EnabledChanged, Sub() BarItems.ForEach(Sub(item) item.Enabled = Control.Enabled)
             ShowChecks()
         End Sub
 
         Private Sub OnItemClick(sender As Object, e As ItemClickEventArgs)
+            If Not Control.Enabled Then Return
             Dim view = TryCast(e.Item, SchedulerViewItem)
             Dim group = TryCast(e.Item, SchedulerGroupItem)
             If view IsNot Nothing Then Control.ActiveViewType = view.ViewType
