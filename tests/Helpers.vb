@@ -161,6 +161,8 @@ Public Class ServicesFixture
     Public Sub Dispose() Implements IDisposable.Dispose
         service.Kill()
         service.Dispose()
+        File.Delete(Accounts)
+        File.Delete(Outbox)
     End Sub
 End Class
 
