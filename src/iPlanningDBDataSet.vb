@@ -20,6 +20,18 @@ Partial Public Class iPlanningDBDataSet
         AddTable("Label", "id", GetType(Integer), "Descrizione", GetType(String), "Colore", GetType(String))
         AddTable("Status", "ID", GetType(Integer), "DescrizioneStatus", GetType(String), "Colore", GetType(String))
         AddTable("ColoriLabel", "NomeColore", GetType(String), "SystemValueColor", GetType(String))
+        AddHandler Label.ColumnChanging, AddressOf ColoreFromNome
+        AddHandler Status.ColumnChanging, AddressOf ColoreFromNome
+    End Sub
+
+    ''' <summary>
+    ''' Mono's DataGridViewComboBoxCell stores the colour's shown name (NomeColore) in Colore instead of its
+    ''' value: the value of that name is put in its place.
+    ''' </summary>
+    Private Sub ColoreFromNome(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
+        If e.Column.ColumnName <> "Colore" Then Return
+        Dim colour As DataRow = ColoriLabel.Rows.Cast(Of DataRow)().FirstOrDefault(Function(r) r("NomeColore").Equals(e.ProposedValue))
+        If colour IsNot Nothing Then e.ProposedValue = colour("SystemValueColor")
     End Sub
 
     ''' <summary>

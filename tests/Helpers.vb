@@ -130,6 +130,8 @@ Public Class ServicesFixture
     Private ReadOnly service As Process
 
     Public Sub New()
+        ' As My.MyApplication does at start, before the web services are called from a window.
+        WindowsFormsSynchronizationContext.AutoInstall = False
         SetCredit(20)
         Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Services.exe")
         service = New Process With {.StartInfo = New ProcessStartInfo("mono", $"""{exe}"" --accounts ""{Accounts}"" --outbox ""{Outbox}""") With {

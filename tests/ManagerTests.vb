@@ -11,14 +11,18 @@ Public Class ManagerTests
             Using labels As New LabelsManager()
                 labels.Show()
                 Assert.Equal(5, labels.LabelDataGridView.Rows.Count)
-                labels.IPlanningDBDataSet.Label.Rows.Add(Nothing, "Urgente", "Color.Purple")
+                ' As the grid sets a row's cells; Mono's combo cell gives the colour's shown name.
+                Dim label = labels.IPlanningDBDataSet.Label.NewRow()
+                label("Descrizione") = "Urgente"
+                label("Colore") = "Rosa"
+                labels.IPlanningDBDataSet.Label.Rows.Add(label)
                 labels.LabelBindingNavigatorSaveItem.PerformClick()
             End Using
             Assert.Equal("Tutte le modifiche sono state apportate. Riavviare iPlanning", dialogs.Messages.Single())
             Using main As New Form1()
                 main.Show()
                 Dialogs.Pump(300)
-                Assert.Equal(Color.Purple, main.SchedulerStorage1.Appointments.Labels.Single(Function(l) l.DisplayName = "Urgente").Color)
+                Assert.Equal(Color.Pink, main.SchedulerStorage1.Appointments.Labels.Single(Function(l) l.DisplayName = "Urgente").Color)
             End Using
         End Using
     End Sub

@@ -9,6 +9,10 @@ Namespace My
         End Sub
 
         Private Sub MyApplication_Startup(sender As Object, e As ApplicationServices.StartupEventArgs) Handles Me.Startup
+            ' Under Mono the HTTP client at times hands its completion to the window's synchronization context
+            ' while that window waits for the web service's reply, and both wait until the timeout: windows
+            ' install none.
+            WindowsFormsSynchronizationContext.AutoInstall = False
             ' Upgrade copies values saved by an earlier version; clearing the flag and saving
             ' makes it run once, so later starts keep current values.
             If My.Settings.MustUpgrade Then
