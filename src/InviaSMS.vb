@@ -59,6 +59,8 @@ Public Class InviaSMS
     Private Sub InviaSMS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         DateTimePicker1.Value = DateTime.Today
+        ' Closed empties the list, and at a new opening the day may not change: the list is filled here too.
+        DateTimePicker1_ValueChanged(DateTimePicker1, EventArgs.Empty)
         txtMessage.Text = My.Settings.MessageText
         CountSMSCredit()
 

@@ -11,8 +11,9 @@ Public Class AppointmentTests
     End Sub
 
     <Fact>
-    Public Sub NewAppointmentIsSavedWithItsIdAndCountedForTheTrial()
+    Public Sub NewAppointmentsAreSavedWithTheirIdsAndCountedForTheTrial()
         Using db As New TestDatabase(), dialogs As New Dialogs()
+            db.AddAppointment("Giulia Verdi", Date.Today.AddHours(12))
             My.Settings.LimiteDiInserimentoRaggiunto = 3
             Using main As New Form1()
                 main.Show()
@@ -28,12 +29,20 @@ Public Class AppointmentTests
                         editor.btnSalva.PerformClick()
                     End Sub)
                 main.NewAppointmentItem1.PerformClick()
-                Dim saved = db.Query("SELECT ID, Subject, StartDate, Cellulare, Abitazione, AltroContatto, Description, Label, ReminderInfo FROM Appointments").Single()
+                Dim saved = db.Query("SELECT ID, Subject, StartDate, Cellulare, Abitazione, AltroContatto, Description, Label, ReminderInfo FROM Appointments WHERE ID > 1").Single()
                 Assert.Equal({"Mario Rossi", Date.Today.AddHours(8).ToString("yyyy-MM-dd HH:mm:ss"), "3331234567", "0612345", "", "Controllo", 1L, "00:15:00"},
                              saved.Skip(1))
-                Dim appointment = main.SchedulerStorage1.Appointments.Items.Single()
-                Assert.Equal(CInt(saved(0)), appointment.Id)
-                Assert.Equal(4, My.Settings.LimiteDiInserimentoRaggiunto)
+                Assert.Equal(CInt(saved(0)), main.SchedulerStorage1.Appointments.Items.Single(Function(a) a.Subject = "Mario Rossi").Id)
+                dialogs.OnForm(Of OutlookAppointmentForm)(
+                    Sub(editor)
+                        editor.txtSubject.Text = "Luca Bruni"
+                        editor.btnSalva.PerformClick()
+                    End Sub)
+                main.NewAppointmentItem1.PerformClick()
+                Dim ids = db.Query("SELECT ID FROM Appointments WHERE Subject = 'Luca Bruni'").Single()
+                Assert.Equal(CInt(ids(0)), main.SchedulerStorage1.Appointments.Items.Single(Function(a) a.Subject = "Luca Bruni").Id)
+                Assert.Equal(3, db.Query("SELECT ID FROM Appointments").Count)
+                Assert.Equal(5, My.Settings.LimiteDiInserimentoRaggiunto)
             End Using
         End Using
     End Sub

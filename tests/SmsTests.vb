@@ -34,6 +34,28 @@ Public Class SmsTests
     End Sub
 
     <Fact>
+    Public Sub InviaSmsListsTodaysAppointmentsEachTimeItIsOpened()
+        services.SetCredit(3)
+        Using db As New TestDatabase(), dialogs As New Dialogs()
+            db.AddAppointment("Mario Rossi", Date.Today.AddHours(23), mobile:="3331112222")
+            Using main As New Form1()
+                main.Show()
+                Dialogs.Pump(300)
+                Dim listed As New List(Of String)
+                For Each opening In {1, 2}
+                    dialogs.OnForm(Of InviaSMS)(
+                        Sub(sms)
+                            listed.AddRange(sms.CheckedListBox1.CheckedItems.Cast(Of String)())
+                            sms.Close()
+                        End Sub)
+                    main.BarButtonSms.PerformClick()
+                Next
+                Assert.Equal({"Mario Rossi, 3331112222, ore: 23:00", "Mario Rossi, 3331112222, ore: 23:00"}, listed)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SendingIsDisabledWithoutCreditOrAccess()
         services.SetCredit(0)
         Using db As New TestDatabase(), dialogs As New Dialogs()

@@ -514,7 +514,7 @@ Namespace DevExpress.XtraScheduler
                     Dim column = ColumnOf(field.Key)
                     If column IsNot Nothing Then view.Row(column) = If(field.Value, DBNull.Value)
                 Next
-                _source.EndEdit()
+                view.EndEdit()
                 apt.Row = view.Row
                 current.Add(apt)
             Finally

@@ -175,7 +175,7 @@ Namespace DevExpress.XtraScheduler
                 view.Owner = Me
             Next
             WorkDays.Owner = Me
-            AddHandler list.DoubleClick, Sub() ShowEditAppointmentForm(SelectedAppointment)
+            AddHandler list.DoubleClick, Sub() If SelectedAppointment Is Nothing Then CreateNewAppointment() Else ShowEditAppointmentForm(SelectedAppointment)
             AddHandler list.KeyDown, Sub(s, e) If e.KeyCode = Keys.Delete Then DeleteSelectedAppointment()
             AddHandler list.ItemMouseHover, AddressOf OnItemMouseHover
         End Sub
