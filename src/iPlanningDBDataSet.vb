@@ -110,18 +110,11 @@ Namespace iPlanningDBDataSetTableAdapters
 
         Public Property ClearBeforeFill As Boolean = True
 
-        Public Property Connection As OleDbConnection
+        Public ReadOnly Property Connection As OleDbConnection
             Get
                 If _connection Is Nothing Then _connection = New OleDbConnection(My.Settings.iPlanningDBConnectionString)
                 Return _connection
             End Get
-            Set(value As OleDbConnection)
-                _connection = value
-                If _adapter Is Nothing Then Return
-                For Each cmd As OleDbCommand In {_adapter.SelectCommand, _adapter.InsertCommand, _adapter.UpdateCommand, _adapter.DeleteCommand}
-                    cmd.Connection = value
-                Next
-            End Set
         End Property
 
         Public ReadOnly Property Adapter As OleDbDataAdapter
@@ -178,10 +171,6 @@ Namespace iPlanningDBDataSetTableAdapters
             Return Adapter.Fill(dataTable)
         End Function
 
-        Public Overridable Function Update(ByVal dataTable As DataTable) As Integer
-            Return Adapter.Update(dataTable)
-        End Function
-
         Public Overridable Function Update(ByVal dataSet As iPlanningDBDataSet) As Integer
             Return Adapter.Update(dataSet, _tableName)
         End Function
@@ -232,7 +221,6 @@ Namespace iPlanningDBDataSetTableAdapters
 
         Public Enum UpdateOrderOption
             InsertUpdateDelete = 0
-            UpdateInsertDelete = 1
         End Enum
 
         Public Property AppointmentsTableAdapter As AppointmentsTableAdapter
@@ -243,33 +231,20 @@ Namespace iPlanningDBDataSetTableAdapters
         Public Property BackupDataSetBeforeUpdate As Boolean
         Public Property UpdateOrder As UpdateOrderOption = UpdateOrderOption.InsertUpdateDelete
 
-        ''' <summary>
-        ''' Inserted and updated rows in the chosen order, then deleted ones; on an error the
-        ''' DataSet gets back the rows it had, if BackupDataSetBeforeUpdate, and the error is thrown.
-        ''' </summary>
+        ''' <summary>Inserted rows, then updated ones, then deleted ones.</summary>
         Public Overridable Function UpdateAll(ByVal dataSet As iPlanningDBDataSet) As Integer
             If dataSet Is Nothing Then Throw New ArgumentNullException(NameOf(dataSet))
             If Not dataSet.HasChanges() Then Return 0
-            Dim backup As DataSet = If(BackupDataSetBeforeUpdate, dataSet.Copy(), Nothing)
             Dim adapters As TableAdapterBase() = {ColoriLabelTableAdapter, LabelTableAdapter, StatusTableAdapter, ResourcesTableAdapter, AppointmentsTableAdapter}
             Dim tables As DataTable() = {dataSet.ColoriLabel, dataSet.Label, dataSet.Status, dataSet.Resources, dataSet.Appointments}
             Dim states As DataViewRowState() = {DataViewRowState.Added, DataViewRowState.ModifiedCurrent, DataViewRowState.Deleted}
-            If UpdateOrder = UpdateOrderOption.UpdateInsertDelete Then states = {DataViewRowState.ModifiedCurrent, DataViewRowState.Added, DataViewRowState.Deleted}
             Dim count As Integer = 0
-            Try
-                For Each state As DataViewRowState In states
-                    For i As Integer = 0 To adapters.Length - 1
-                        Dim rows() As DataRow = tables(i).Select(Nothing, Nothing, state)
-                        If adapters(i) IsNot Nothing AndAlso rows.Length > 0 Then count += adapters(i).Update(rows)
-                    Next
+            For Each state As DataViewRowState In states
+                For i As Integer = 0 To adapters.Length - 1
+                    Dim rows() As DataRow = tables(i).Select(Nothing, Nothing, state)
+                    If adapters(i) IsNot Nothing AndAlso rows.Length > 0 Then count += adapters(i).Update(rows)
                 Next
-            Catch
-                If backup IsNot Nothing Then
-                    dataSet.Clear()
-                    dataSet.Merge(backup)
-                End If
-                Throw
-            End Try
+            Next
             Return count
         End Function
     End Class

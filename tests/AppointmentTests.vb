@@ -80,7 +80,6 @@ Public Class AppointmentTests
             Using main As New Form1()
                 main.Show()
                 Dialogs.Pump(300)
-                main.SchedulerControl.Refresh()
                 Dim list = main.SchedulerControl.Controls.OfType(Of ListView)().Single()
                 Dim rows = list.Items.Cast(Of ListViewItem)().Where(Function(i) TypeOf i.Tag Is AppointmentViewInfo).ToList()
                 Dim hover = GetType(ListView).GetMethod("OnItemMouseHover", BindingFlags.NonPublic Or BindingFlags.Instance)

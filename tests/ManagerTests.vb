@@ -45,7 +45,7 @@ Public Class ManagerTests
             End Using
             Assert.Equal({"R1", "Dott. Neri"}, db.Query("SELECT ResourceID, ResourceName FROM Resources").Single())
             Assert.Equal("Disponibile", db.Query("SELECT DescrizioneStatus FROM Status ORDER BY ID").First()(0))
-            Assert.All(dialogs.Messages, Sub(m) Assert.StartsWith("Tutte le modifiche sono state apportate.", m))
+            Assert.Equal({"Tutte le modifiche sono state apportate. Riavviare iPlanning", "Tutte le modifiche sono state apportate. Riavviare iPlanning"}, dialogs.Messages)
         End Using
     End Sub
 

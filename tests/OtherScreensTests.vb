@@ -35,13 +35,21 @@ Public Class OtherScreensTests
     End Sub
 
     <Fact>
-    Public Sub SuIPlanningShowsTheVersionAndTheLicensee()
-        My.Settings.NomeLicenzatario = "Studio Rossi"
-        My.Settings.NumeroLicenza = "0042"
-        Using credit As New Credit()
-            credit.Show()
-            Assert.Equal("iPlanning v." & GetType(Form1).Assembly.GetName().Version.ToString(), credit.lblNome.Text)
-            Assert.Equal("Licenziatario: Studio Rossi" & vbCrLf & "Numero licenza: 0042", credit.lblLicenza.Text)
+    Public Sub SuIPlanningShowsTheVersionOfTheEvaluationCopy()
+        Using db As New TestDatabase(), dialogs As New Dialogs()
+            Using main As New Form1()
+                main.Show()
+                Dialogs.Pump(300)
+                Dim shown As String() = Nothing
+                dialogs.OnForm(Of Credit)(
+                    Sub(credit)
+                        shown = {credit.lblNome.Text, credit.lblLicenza.Text, credit.lblSupporto.Text}
+                        credit.Close()
+                    End Sub)
+                main.BarButtonItem1.PerformClick()
+                Assert.Equal({"iPlanning v." & GetType(Form1).Assembly.GetName().Version.ToString(), "Versione di valutazione",
+                              "Supporto tecnico: " & InfoLicenza.EmailSupport}, shown)
+            End Using
         End Using
     End Sub
 

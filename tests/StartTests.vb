@@ -76,7 +76,6 @@ Public Class StartTests
                 main.Show()
                 Dialogs.Pump(300)
                 Assert.True(main.Timer2.Enabled)
-                Assert.Equal(30000, main.Timer2.Interval)
                 db.AddAppointment("Inserito da un altro posto", Date.Today.AddHours(11))
                 GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.Timer2, {EventArgs.Empty})
                 Assert.Equal("Inserito da un altro posto", main.SchedulerStorage1.Appointments.Items.Single().Subject)

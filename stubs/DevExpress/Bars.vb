@@ -6,9 +6,7 @@ Imports DevExpress.XtraEditors.Repository
 
 Namespace DevExpress.Utils
     Public Enum DefaultBoolean
-        [True]
         [False]
-        [Default]
     End Enum
 
     Public Class AppearanceOptions
@@ -53,34 +51,27 @@ End Namespace
 
 Namespace DevExpress.XtraEditors.Controls
     Public Enum ButtonPredefines
-        Ellipsis
         Combo
     End Enum
 
     Public Enum EditValueChangedFiringMode
         [Default]
-        Buffered
     End Enum
 
     Public Enum BorderStyles
-        [Default]
         NoBorder
         Flat
     End Enum
 
     Public Class EditorButton
-        Public Property Kind As ButtonPredefines
         Public Sub New()
         End Sub
         Public Sub New(kind As ButtonPredefines)
-            Me.Kind = kind
         End Sub
     End Class
 
     Public Class CheckedListBoxItem
-        Public Property Value As Object
         Public Sub New(value As Object)
-            Me.Value = value
         End Sub
     End Class
 End Namespace
@@ -134,15 +125,11 @@ Namespace DevExpress.XtraBars
     Public Enum BarItemVisibility
         Always
         Never
-        OnlyInCustomizing
-        OnlyInRuntime
     End Enum
 
     Public Enum BarItemPaintStyle
         [Default]
-        Caption
         CaptionGlyph
-        CaptionInMenu
     End Enum
 
     Public Delegate Sub ItemClickEventHandler(sender As Object, e As ItemClickEventArgs)

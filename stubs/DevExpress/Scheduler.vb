@@ -34,10 +34,6 @@ Namespace DevExpress.XtraScheduler
 
     Public Enum AppointmentType
         Normal
-        Pattern
-        Occurrence
-        ChangedOccurrence
-        DeletedOccurrence
     End Enum
 
     Public Class AppointmentCustomFieldMapping
@@ -76,10 +72,6 @@ Namespace DevExpress.XtraScheduler
 #Region "Events"
     Public Class PersistentObjectsEventArgs
         Inherits EventArgs
-        Public ReadOnly Property Objects As IList
-        Public Sub New(objects As IList)
-            Me.Objects = objects
-        End Sub
     End Class
 
     Public Class PersistentObjectCancelEventArgs
@@ -294,12 +286,6 @@ Namespace DevExpress.XtraScheduler
         Public ReadOnly Property Id As Object
             Get
                 Return GetValue("AppointmentId")
-            End Get
-        End Property
-
-        Public ReadOnly Property Type As AppointmentType
-            Get
-                Return CType(If(GetValue("Type"), 0), AppointmentType)
             End Get
         End Property
 
@@ -606,15 +592,15 @@ Namespace DevExpress.XtraScheduler
         End Sub
 
         Friend Sub OnInserted(apt As Appointment)
-            RaiseEvent AppointmentsInserted(Me, New PersistentObjectsEventArgs({apt}))
+            RaiseEvent AppointmentsInserted(Me, New PersistentObjectsEventArgs())
         End Sub
 
         Friend Sub OnChanged(apt As Appointment)
-            RaiseEvent AppointmentsChanged(Me, New PersistentObjectsEventArgs({apt}))
+            RaiseEvent AppointmentsChanged(Me, New PersistentObjectsEventArgs())
         End Sub
 
         Friend Sub OnDeleted(apt As Appointment)
-            RaiseEvent AppointmentsDeleted(Me, New PersistentObjectsEventArgs({apt}))
+            RaiseEvent AppointmentsDeleted(Me, New PersistentObjectsEventArgs())
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

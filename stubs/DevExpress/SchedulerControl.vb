@@ -99,10 +99,6 @@ Namespace DevExpress.XtraScheduler
         Public ReadOnly Property WorkWeekView As New WorkWeekView
         Public ReadOnly Property FullWeekView As New FullWeekView
         Public ReadOnly Property WeekView As New SchedulerViewBase
-        Public ReadOnly Property MonthView As New SchedulerViewBase
-        Public ReadOnly Property TimelineView As New SchedulerViewBase
-        Public ReadOnly Property GanttView As New SchedulerViewBase
-        Public ReadOnly Property AgendaView As New SchedulerViewBase
     End Class
 
     Public Class WorkDaysCollection
@@ -282,12 +278,6 @@ Namespace DevExpress.XtraScheduler
             MyBase.OnHandleCreated(e)
             Render()
             ReminderTimer.Start()
-        End Sub
-
-        ''' <summary>Lists the appointments again at once.</summary>
-        Public Overrides Sub Refresh()
-            Render()
-            MyBase.Refresh()
         End Sub
 
         Private Sub Render()

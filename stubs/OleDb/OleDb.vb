@@ -20,13 +20,9 @@ Namespace Global.System.Data.OleDb
 
         Private _connectionString As String = ""
         Private _cn As SqliteConnection
-        Private _tx As SqliteTransaction
 
         Shared Sub New()
             SQLitePCL.Batteries.Init()
-        End Sub
-
-        Public Sub New()
         End Sub
 
         Public Sub New(ByVal connectionString As String)
@@ -83,8 +79,7 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Protected Overrides Function BeginDbTransaction(isolationLevel As IsolationLevel) As DbTransaction
-            _tx = _cn.BeginTransaction()
-            Return _tx
+            Throw New NotSupportedException()
         End Function
 
         Protected Overrides Function CreateDbCommand() As DbCommand
@@ -100,7 +95,6 @@ Namespace Global.System.Data.OleDb
         Friend Function CreateSqliteCommand(ByVal sql As String, ByVal parameters As OleDbParameterCollection) As SqliteCommand
             If State <> ConnectionState.Open Then Throw New InvalidOperationException("La connessione non è aperta.")
             Dim cmd As SqliteCommand = _cn.CreateCommand()
-            If _tx IsNot Nothing AndAlso _tx.Connection IsNot Nothing Then cmd.Transaction = _tx
             Dim text As New StringBuilder
             Dim n As Integer = 0
             ' The pieces in odd places are the '...' string literals, which are left as they are.
@@ -135,13 +129,6 @@ Namespace Global.System.Data.OleDb
         Inherits DbCommand
 
         Private ReadOnly _parameters As New OleDbParameterCollection
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal cmdText As String)
-            CommandText = cmdText
-        End Sub
 
         Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection)
             CommandText = cmdText
@@ -382,11 +369,6 @@ Namespace Global.System.Data.OleDb
         Public Sub New()
         End Sub
 
-        Public Sub New(ByVal name As String, ByVal value As Object)
-            ParameterName = name
-            Me.Value = value
-        End Sub
-
         Public Sub New(ByVal name As String, ByVal dataType As OleDbType, ByVal size As Integer, ByVal srcColumn As String)
             ParameterName = name
             OleDbType = dataType
@@ -420,17 +402,10 @@ Namespace Global.System.Data.OleDb
             Return value
         End Function
 
-        Public Function AddWithValue(ByVal parameterName As String, ByVal value As Object) As OleDbParameter
-            Return Add(New OleDbParameter(parameterName, value))
-        End Function
-
-        Default Public Shadows Property Item(ByVal index As Integer) As OleDbParameter
+        Default Public Shadows ReadOnly Property Item(ByVal index As Integer) As OleDbParameter
             Get
                 Return _items(index)
             End Get
-            Set(value As OleDbParameter)
-                _items(index) = value
-            End Set
         End Property
 
         Public Overloads Overrides Function Add(value As Object) As Integer
