@@ -267,7 +267,7 @@ Namespace DevExpress.XtraScheduler
             If Row Is Nothing Then Return
             Dim column = Storage.ColumnOf(field)
             If column IsNot Nothing Then Row(column) = If(value, DBNull.Value)
-            If updating = 0 Then Storage.OnChanged(Me)
+            If updating = 0 Then Storage.OnChanged()
         End Sub
 
         Public Sub BeginUpdate()
@@ -276,7 +276,7 @@ Namespace DevExpress.XtraScheduler
 
         Public Sub EndUpdate()
             updating -= 1
-            If updating = 0 AndAlso Row IsNot Nothing Then Storage.OnChanged(Me)
+            If updating = 0 AndAlso Row IsNot Nothing Then Storage.OnChanged()
         End Sub
 
         Public Sub Delete()
@@ -506,7 +506,7 @@ Namespace DevExpress.XtraScheduler
             Finally
                 busy = False
             End Try
-            owner.OnInserted(apt)
+            owner.OnInserted()
             RaiseEvent Changed(Me, EventArgs.Empty)
             Return current.IndexOf(apt)
         End Function
@@ -521,12 +521,12 @@ Namespace DevExpress.XtraScheduler
                 busy = False
             End Try
             apt.Row = Nothing
-            owner.OnDeleted(apt)
+            owner.OnDeleted()
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
 
-        Friend Sub OnChanged(apt As Appointment)
-            owner.OnChanged(apt)
+        Friend Sub OnChanged()
+            owner.OnChanged()
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
     End Class
@@ -591,15 +591,15 @@ Namespace DevExpress.XtraScheduler
             RaiseEvent AppointmentInserting(Me, e)
         End Sub
 
-        Friend Sub OnInserted(apt As Appointment)
+        Friend Sub OnInserted()
             RaiseEvent AppointmentsInserted(Me, New PersistentObjectsEventArgs())
         End Sub
 
-        Friend Sub OnChanged(apt As Appointment)
+        Friend Sub OnChanged()
             RaiseEvent AppointmentsChanged(Me, New PersistentObjectsEventArgs())
         End Sub
 
-        Friend Sub OnDeleted(apt As Appointment)
+        Friend Sub OnDeleted()
             RaiseEvent AppointmentsDeleted(Me, New PersistentObjectsEventArgs())
         End Sub
 
