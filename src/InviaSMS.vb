@@ -58,9 +58,9 @@ Public Class InviaSMS
 
     Private Sub InviaSMS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
+        ' Closed empties the list; when the day is already today, setting it fills nothing.
+        If DateTimePicker1.Value = DateTime.Today Then DateTimePicker1_ValueChanged(DateTimePicker1, EventArgs.Empty)
         DateTimePicker1.Value = DateTime.Today
-        ' Closed empties the list, and at a new opening the day may not change: the list is filled here too.
-        DateTimePicker1_ValueChanged(DateTimePicker1, EventArgs.Empty)
         txtMessage.Text = My.Settings.MessageText
         CountSMSCredit()
 
