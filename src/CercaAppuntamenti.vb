@@ -32,9 +32,9 @@ Public Class CercaAppuntamenti
                 Dim Cliente As New Clienti
 
                 With Cliente
-                    .Nominativo = Reader.Item("Subject")
+                    .Nominativo = Reader.Item("Subject").ToString
                     .GiornoAppuntamento = Reader.Item("StartDate")
-                    .DescrizioneAppuntamento = Reader.Item("Description")
+                    .DescrizioneAppuntamento = Reader.Item("Description").ToString
                 End With
 
                 Dim itemClienteALista = $"{Cliente.Nominativo.ToUpper()}, prossimo appuntamento: {Cliente.GiornoAppuntamento.ToShortDateString()}, ore {Cliente.OrarioInizio} ({Cliente.DescrizioneAppuntamento})"
@@ -42,8 +42,9 @@ Public Class CercaAppuntamenti
                 DataGridView1.Rows.Add(itemClienteALista)
 
             End While
+            Reader.Close()
         Catch ex As Exception
-
+            MsgBox("Non è stato possibile completare la ricerca. Dettaglio errore: " & ex.Message, vbCritical, InfoLicenza.SoftwareName)
         End Try
     End Sub
 
@@ -85,9 +86,9 @@ Public Class CercaAppuntamenti
                 Dim Cliente As New Clienti
 
                 With Cliente
-                    .Nominativo = Reader.Item("Subject")
+                    .Nominativo = Reader.Item("Subject").ToString
                     .GiornoAppuntamento = Reader.Item("StartDate")
-                    .DescrizioneAppuntamento = Reader.Item("Description")
+                    .DescrizioneAppuntamento = Reader.Item("Description").ToString
                 End With
 
                 Dim itemClienteALista = $"{Cliente.Nominativo.ToUpper()}, prossimo appuntamento: {Cliente.GiornoAppuntamento.ToShortDateString()}, ore {Cliente.OrarioInizio} ({Cliente.DescrizioneAppuntamento})"
@@ -95,8 +96,9 @@ Public Class CercaAppuntamenti
                 DataGridView1.Rows.Add(itemClienteALista)
 
             End While
+            Reader.Close()
         Catch ex As Exception
-
+            MsgBox("Non è stato possibile completare la ricerca. Dettaglio errore: " & ex.Message, vbCritical, InfoLicenza.SoftwareName)
         End Try
     End Sub
 End Class

@@ -15,20 +15,20 @@ Partial Public Class Form1
 
     Private Sub BarEditEndHour_EditValueChanged(sender As Object, e As EventArgs) Handles BarEditEndHour.EditValueChanged
 
-        Dim Orario As New TimeSpan
+        Dim Orario As TimeSpan = My.Settings.EndHourWork
         Try
 
             Dim a As Date
-            ' Throws when EditValue can't be converted to Date. Orario then stays at its initial
-            ' zero.
+            ' Throws when EditValue can't be converted to Date. Orario then keeps the stored end
+            ' hour.
             a = BarEditEndHour.EditValue
             Orario = a.TimeOfDay
             My.Settings.EndHourWork = Orario
         Catch ex As Exception
 
         Finally
-            ' This runs even when reading the value fails, so an unreadable entry stores a zero
-            ' TimeSpan (midnight) as the end of the working day.
+            ' This runs even when reading the value fails, so an unreadable entry leaves the end
+            ' of the working day as it was.
             My.Settings.EndHourWork = Orario
 
         End Try

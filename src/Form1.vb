@@ -339,7 +339,7 @@ Partial Public Class Form1
             End If
 
             Dim client As New System.Net.WebClient
-            client.DownloadFileAsync(New Uri(resultAggiornamentiDisponibili.LinkDownload), NewPath & String.Format("\{0}.{1}", NomeFile, NomeEstensioneFile))
+            client.DownloadFileAsync(New Uri(resultAggiornamentiDisponibili.LinkDownload), NewPath & String.Format("\{0}", NomeFile))
             ToolStripProgressBar1.Visible = True
             StatusLabelAggiornamenti.Visible = True
             StatusLabelAggiornamenti.Text = "Download aggiornamenti in corso..."
@@ -360,6 +360,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub DownloadCompleted(sender As Object, e As AsyncCompletedEventArgs)
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            StatusLabelAggiornamenti.Visible = True
+            StatusLabelAggiornamenti.Text = "Download aggiornamenti non riusciti"
+            Exit Sub
+        End If
         Dim appIcon As New NotifyIcon
         appIcon.BalloonTipTitle = "Aggiornamento scaricato"
         appIcon.BalloonTipText = String.Format("L'aggiornamento è stato scaricato correttamente. Chiudere {0} e procedere all'installazione del file appena scaricato. Se necessario, disinstallare la versione precedente da Installazione Applicazioni del Pannello di controllo", My.Application.Info.Title)
@@ -403,12 +408,13 @@ Partial Public Class Form1
 
             Dim Temp As New CustomLabel
             Temp.ID = ReaderColori("id")
-            Temp.Descrizione = ReaderColori("Descrizione")
+            Temp.Descrizione = ReaderColori("Descrizione").ToString
             Temp.Colore = ReaderColori("Colore").ToString.Replace("Color.", "")
 
             Listacolori.Add(Temp)
 
         Loop
+        ReaderColori.Close()
 
         Dim Labelcollection As IAppointmentLabelStorage = SchedulerControl.DataStorage.Appointments.Labels
         Labelcollection.Clear()
@@ -429,12 +435,13 @@ Partial Public Class Form1
 
             Dim Temp As New CustomLabel
             Temp.ID = ReaderStatus("ID")
-            Temp.Descrizione = ReaderStatus("DescrizioneStatus")
+            Temp.Descrizione = ReaderStatus("DescrizioneStatus").ToString
             Temp.Colore = ReaderStatus("Colore").ToString.Replace("Color.", "")
 
             ListaStatus.Add(Temp)
 
         Loop
+        ReaderStatus.Close()
 
         Dim Statuscollection As IAppointmentStatusStorage = SchedulerControl.DataStorage.Appointments.Statuses
         Statuscollection.Clear()
@@ -514,7 +521,7 @@ Partial Public Class Form1
 
 
     Private Sub BarEditStartHour_EditValueChanged(sender As Object, e As EventArgs) Handles BarEditStartHour.EditValueChanged
-        Dim StartTimeSpan As New TimeSpan
+        Dim StartTimeSpan As TimeSpan = My.Settings.StartHourWork
         Try
             Dim StartDateTime As Date = Nothing
 

@@ -44,14 +44,15 @@ Public Class InviaSMS
 
         While reader.Read()
             ClienteObj = New Clienti
-            ClienteObj.Nominativo = reader("Subject")
+            ClienteObj.Nominativo = reader("Subject").ToString
             ClienteObj.GiornoAppuntamento = reader("StartDate")
-            ClienteObj.Telefono = reader("Cellulare")
+            ClienteObj.Telefono = reader("Cellulare").ToString
 
             ' Only the display string is stored, checked by default, and Button1_Click parses it
             ' back, so the ToString format must stay in step.
             CheckedListBox1.Items.Add(ClienteObj.ToString, True)
         End While
+        reader.Close()
 
 
     End Sub
@@ -79,21 +80,24 @@ Public Class InviaSMS
             For Each baseunit As Object In CheckedListBox1.CheckedItems
 
                 ' Items are strings from Clienti.ToString, "name, phone, ore: H:MM", so the fields
-                ' are found by position. Example: "ROSSI, 333 12, ore: 9:05" gives "ROSSI",
-                ' "33312" after spaces are removed, and " 9:05".
+                ' are found by position from the end, as the name may hold commas. Example:
+                ' "ROSSI, MARIO, 333 12, ore: 9:05" gives "ROSSI, MARIO", "33312" after spaces are
+                ' removed, and " 9:05".
                 Dim campi() As String = baseunit.ToString.Split(",")
 
-                Dim Nominativo As String = campi(0)
+                Dim Nominativo As String = String.Join(",", campi, 0, campi.Length - 2)
                 ' +39 is prepended to every number, so stored numbers must not already carry a
                 ' prefix.
-                Dim Telefono As String = String.Format("+39{0}", campi(1).Replace(" ", "").ToString)
-                Dim Orario As String = campi(2).ToString.Replace("ore: ", "")
+                Dim Telefono As String = String.Format("+39{0}", campi(campi.Length - 2).Replace(" ", "").ToString)
+                Dim Orario As String = campi(campi.Length - 1).ToString.Replace("ore: ", "")
 
                 Try
                     Dim CorpoMessaggio As String = customTextFromPlaceholder(txtMessage.Text, Nominativo, DateTimePicker1.Value.ToShortDateString, Orario)
 
                     Dim SMSService As New PELREMEX_SMSSenderSoapClient
-                    SMSService.SendSMS(PIVAAccountSms, PIVAAccountSms, Telefono, CorpoMessaggio, AccountSms, PasswordAccountSMS)
+                    Dim DettaglioCodice As outputDettaglio = SMSService.SendSMS(PIVAAccountSms, PIVAAccountSms, Telefono, CorpoMessaggio, AccountSms, PasswordAccountSMS)
+                    ' Only code 0 confirms sending; a refused message is told and the others still go.
+                    If DettaglioCodice.codice <> 0 Then MsgBox("Non è stato possibile procedere all'invio a " & Nominativo & ". Dettaglio errore: " & DettaglioCodice.descrizione, vbCritical, InfoLicenza.SoftwareName)
 
                 Catch ex As Exception
                     MsgBox("Non è stato possibile procedere all'invio. Dettaglio errore: " & ex.Message, vbCritical, InfoLicenza.SoftwareName)

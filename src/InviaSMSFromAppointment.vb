@@ -61,6 +61,8 @@ Public Class InviaSMSFromAppointment
                 ' Only code 0 confirms sending; credit is refreshed either way.
                 If DettaglioCodice.codice = 0 Then
                     MsgBox("SMS inviato correttamente", vbInformation, InfoLicenza.SoftwareName)
+                Else
+                    MsgBox("Non è stato possibile procedere all'invio dell'SMS. Dettaglio errore: " & DettaglioCodice.descrizione, vbCritical, InfoLicenza.SoftwareName)
                 End If
             Catch ex As Exception
                 MsgBox("Non è stato possibile procedere all'invio dell'SMS. Dettaglio errore: " & ex.Message, vbCritical, InfoLicenza.SoftwareName)

@@ -11,8 +11,12 @@ Public Class LabelsManager
             MsgBox("Tutte le modifiche sono state apportate. Riavviare " & InfoLicenza.SoftwareName, vbOKOnly + vbInformation, Nothing)
         Catch ex As Exception
             MsgBox("Si è verificato un errore. Riprova. Se il problema persiste contattare il supporto tecnico", vbOKOnly + vbCritical, "Errore")
-            ' Reloading clears the Label table, discarding unsaved edits.
-            Me.LabelTableAdapter.Fill(Me.IPlanningDBDataSet.Label)
+            ' Reloading clears the Label table, discarding unsaved edits; a reload that fails too
+            ' is passed over, as the message has told of it.
+            Try
+                Me.LabelTableAdapter.Fill(Me.IPlanningDBDataSet.Label)
+            Catch
+            End Try
         End Try
 
     End Sub

@@ -13,8 +13,12 @@ Public Class ResourcesManager
         Catch ex As Exception
             MsgBox("Si è verificato un errore. Riprova. Se il problema persiste contattare il supporto tecnico", vbCritical, "Errore")
             ' ClearBeforeFill is True, so reloading drops every unsaved change and shows the
-            ' database contents again.
-            Me.ResourcesTableAdapter.Fill(Me.IPlanningDBDataSet.Resources)
+            ' database contents again; a reload that fails too is passed over, as the message has
+            ' told of it.
+            Try
+                Me.ResourcesTableAdapter.Fill(Me.IPlanningDBDataSet.Resources)
+            Catch
+            End Try
         End Try
     End Sub
 

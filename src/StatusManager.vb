@@ -11,8 +11,11 @@ Public Class StatusManager
         Catch ex As Exception
             MsgBox("Si è verificato un errore. Riprova. Se il problema persiste contattare il supporto tecnico", MsgBoxStyle.Critical, "Errore")
             ' Refilling replaces the table from the database, discarding unsaved edits after a
-            ' failed save.
-            Me.StatusTableAdapter.Fill(Me.IPlanningDBDataSet.Status)
+            ' failed save; a refill that fails too is passed over, as the message has told of it.
+            Try
+                Me.StatusTableAdapter.Fill(Me.IPlanningDBDataSet.Status)
+            Catch
+            End Try
         End Try
     End Sub
 

@@ -19,11 +19,13 @@ Public Class ManagerTests
                 labels.LabelBindingNavigatorSaveItem.PerformClick()
             End Using
             Assert.Equal("Tutte le modifiche sono state apportate. Riavviare iPlanning", dialogs.Messages.Single())
+            db.Execute("UPDATE Label SET Descrizione = NULL WHERE id = 1")
             Using main As New Form1()
                 main.Show()
                 Dialogs.Pump(300)
                 Assert.Equal(Color.Pink, main.SchedulerStorage1.Appointments.Labels.Single(Function(l) l.DisplayName = "Urgente").Color)
             End Using
+            Assert.Single(dialogs.Messages)
         End Using
     End Sub
 
@@ -46,6 +48,13 @@ Public Class ManagerTests
             Assert.Equal({"R1", "Dott. Neri"}, db.Query("SELECT ResourceID, ResourceName FROM Resources").Single())
             Assert.Equal("Disponibile", db.Query("SELECT DescrizioneStatus FROM Status ORDER BY ID").First()(0))
             Assert.Equal({"Tutte le modifiche sono state apportate. Riavviare iPlanning", "Tutte le modifiche sono state apportate. Riavviare iPlanning"}, dialogs.Messages)
+            Using statuses As New StatusManager()
+                statuses.Show()
+                IO.File.Delete(db.Path)
+                statuses.IPlanningDBDataSet.Status.Rows(0)("DescrizioneStatus") = "Assente"
+                statuses.StatusBindingNavigatorSaveItem.PerformClick()
+            End Using
+            Assert.Equal("Si è verificato un errore. Riprova. Se il problema persiste contattare il supporto tecnico", dialogs.Messages.Last())
         End Using
     End Sub
 

@@ -17,20 +17,25 @@ Public Class SmsTests
         Using db As New TestDatabase(), dialogs As New Dialogs()
             db.AddAppointment("Mario Rossi", day.AddHours(9).AddMinutes(5), mobile:="333 1112222")
             db.AddAppointment("Anna Bianchi", day.AddHours(15.5), mobile:="3474445555")
+            db.AddAppointment("Verdi, Luca", day.AddHours(17), mobile:="3201112222")
+            db.AddAppointment("Neri Ugo", day.AddHours(18))
+            db.Execute("UPDATE Appointments SET Cellulare = NULL WHERE Subject = 'Neri Ugo'")
             db.AddAppointment("Altro giorno", day.AddDays(1).AddHours(9), mobile:="3209998888")
             Using sms As New InviaSMS()
                 sms.Show()
                 sms.DateTimePicker1.Value = day
-                Assert.Equal(2, sms.CheckedListBox1.CheckedItems.Count)
+                Assert.Equal(4, sms.CheckedListBox1.CheckedItems.Count)
                 Assert.Equal("Numero SMS disponibili: 20", sms.NrCrediti.Text)
                 sms.Button1.PerformClick()
-                Assert.Equal("Numero SMS disponibili: 18", sms.NrCrediti.Text)
+                Assert.Equal("Numero SMS disponibili: 17", sms.NrCrediti.Text)
             End Using
+            Assert.Equal("Non è stato possibile procedere all'invio a Neri Ugo. Dettaglio errore: Numero di destinazione non valido: +39", dialogs.Messages.Last())
         End Using
         Dim sent = services.SentMessages()
-        Assert.Equal(2, sent.Length)
+        Assert.Equal(3, sent.Length)
         Assert.Contains($"+393331112222{vbTab}Gentile MARIO ROSSI, appuntamento il {day.ToShortDateString()} alle  9:05", sent(0))
         Assert.Contains($"+393474445555{vbTab}Gentile ANNA BIANCHI, appuntamento il {day.ToShortDateString()} alle  15:30", sent(1))
+        Assert.Contains($"+393201112222{vbTab}Gentile VERDI, LUCA, appuntamento il {day.ToShortDateString()} alle  17:00", sent(2))
     End Sub
 
     <Fact>
@@ -99,6 +104,11 @@ Public Class SmsTests
                 Assert.Equal("Invia SMS a: MARIO ROSSI", title)
             End Using
             Assert.Equal("SMS inviato correttamente", dialogs.Messages.Last())
+            Using sms As New InviaSMSFromAppointment("Anna Bianchi", "12", start, start)
+                sms.Show()
+                sms.Button1.PerformClick()
+            End Using
+            Assert.Equal("Non è stato possibile procedere all'invio dell'SMS. Dettaglio errore: Numero di destinazione non valido: +3912", dialogs.Messages.Last())
         End Using
         Assert.Contains($"+393331112222{vbTab}Gentile MARIO ROSSI, appuntamento il {start.ToShortDateString()} alle {start.ToShortTimeString()}", services.SentMessages().Single())
     End Sub
