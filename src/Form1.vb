@@ -330,7 +330,6 @@ Partial Public Class Form1
         Try
 
             Dim NomeFile As String = (resultAggiornamentiDisponibili.LinkDownload.Split(New Char() {"/"c})(resultAggiornamentiDisponibili.LinkDownload.Split(New Char() {"/"c}).Length - 1))
-            Dim NomeEstensioneFile As String = (NomeFile.Split(New Char() {"."c})(NomeFile.Split(New Char() {"."c}).Length - 1))
 
 
 
