@@ -76,11 +76,11 @@ Partial Public Class Form1
         SettingsSMS.ShowDialog()
     End Sub
 
-    Private Sub BarButtonItem6_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles ButtonAcquista.ItemClick
+    Private Sub ButtonAcquista_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles ButtonAcquista.ItemClick
         Attivazione.ShowDialog()
     End Sub
 
-    Private Sub BarButtonItem6_ItemClick_1(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem6.ItemClick
+    Private Sub BarButtonItem6_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem6.ItemClick
         SharedClass.ConfigDB()
     End Sub
 

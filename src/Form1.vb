@@ -65,7 +65,7 @@ Partial Public Class Form1
             AddHandler SchedulerStorage1.AppointmentsDeleted, _
                 New PersistentObjectsEventHandler(AddressOf OnAppointmentChangedInsertedDeleted)
             AddHandler AppointmentsTableAdapter.Adapter.RowUpdated, _
-                New System.Data.OleDb.OleDbRowUpdatedEventHandler(AddressOf PlanningTableAdapter_RowUpdated)
+                New System.Data.OleDb.OleDbRowUpdatedEventHandler(AddressOf AppointmentsTableAdapter_RowUpdated)
 
 
         Catch ex As Exception
@@ -379,7 +379,7 @@ Partial Public Class Form1
         Me.IPlanningDBDataSet.AcceptChanges()
     End Sub
 
-    Private Sub PlanningTableAdapter_RowUpdated( _
+    Private Sub AppointmentsTableAdapter_RowUpdated( _
             ByVal sender As Object, ByVal e As System.Data.OleDb.OleDbRowUpdatedEventArgs)
 
         If e.Status <> UpdateStatus.Continue OrElse _

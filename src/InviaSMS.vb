@@ -112,7 +112,7 @@ Public Class InviaSMS
 
     End Sub
 
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles txtMessage.TextChanged
+    Private Sub txtMessage_TextChanged(sender As Object, e As EventArgs) Handles txtMessage.TextChanged
         ' Counts the template as typed, not the text after placeholders are replaced.
         Dim CaratteriRimanenti As Integer = 160 - txtMessage.TextLength
 
