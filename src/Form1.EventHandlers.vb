@@ -18,11 +18,11 @@ Partial Public Class Form1
         Dim Orario As TimeSpan = My.Settings.EndHourWork
         Try
 
-            Dim a As Date
+            Dim EndDateTime As Date
             ' Throws when EditValue can't be converted to Date. Orario then keeps the stored end
             ' hour.
-            a = BarEditEndHour.EditValue
-            Orario = a.TimeOfDay
+            EndDateTime = BarEditEndHour.EditValue
+            Orario = EndDateTime.TimeOfDay
             My.Settings.EndHourWork = Orario
         Catch ex As Exception
 
@@ -114,18 +114,18 @@ Partial Public Class Form1
             e.ShowSubject = True
             Dim separators() As [Char] = {}
             ' An empty separator array makes Split break on whitespace. The result always has at
-            ' least one element, so sargs(0) exists even for an empty subject.
-            Dim sargs As String() = e.Subject.Split(separators)
-            Dim Ticks As String
-            If sargs.Length <= 1 Then
-                Ticks = sargs(0)
+            ' least one element, so words(0) exists even for an empty subject.
+            Dim words As String() = e.Subject.Split(separators)
+            Dim FirstWords As String
+            If words.Length <= 1 Then
+                FirstWords = words(0)
             Else
                 ' Only the first two words of the subject are kept. For example, "Check up today"
                 ' becomes "Check up".
-                Ticks = String.Format("{0} {1}", sargs(0), sargs(1))
+                FirstWords = String.Format("{0} {1}", words(0), words(1))
             End If
 
-            e.Subject = String.Format("{0}, {1}", Ticks, e.Appointment.Description)
+            e.Subject = String.Format("{0}, {1}", FirstWords, e.Appointment.Description)
 
             e.SubjectAppearance.Font = New Font("Tahoma", 8, FontStyle.Bold)
             ' Custom field index 7 must exist. If it doesn't, the exception is swallowed and the

@@ -288,8 +288,8 @@ Partial Public Class Form1
 
         If My.Settings.Attivo = True Then
             Try
-                Dim myNumberService As ServiceActivationSoapClient = New ServiceActivationSoapClient
-                resultAggiornamentiDisponibili = myNumberService.LastVersionAvailable(InfoLicenza.SoftwareName, InfoLicenza.Versione.ToString)
+                Dim activationService As ServiceActivationSoapClient = New ServiceActivationSoapClient
+                resultAggiornamentiDisponibili = activationService.LastVersionAvailable(InfoLicenza.SoftwareName, InfoLicenza.Versione.ToString)
                 If resultAggiornamentiDisponibili.IsNewVersionAvailable Then
 
                     Dim appIcon As New NotifyIcon

@@ -77,13 +77,13 @@ Public Class InviaSMS
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
         If MsgBox("Si vuole procedere con l'invio degli sms?", vbOKCancel, InfoLicenza.SoftwareName) = vbOK Then
-            For Each baseunit As Object In CheckedListBox1.CheckedItems
+            For Each checkedItem As Object In CheckedListBox1.CheckedItems
 
                 ' Items are strings from Clienti.ToString, "name, phone, ore: H:MM", so the fields
                 ' are found by position from the end, as the name may hold commas. Example:
                 ' "ROSSI, MARIO, 333 12, ore: 9:05" gives "ROSSI, MARIO", "33312" after spaces are
                 ' removed, and " 9:05".
-                Dim campi() As String = baseunit.ToString.Split(",")
+                Dim campi() As String = checkedItem.ToString.Split(",")
 
                 Dim Nominativo As String = String.Join(",", campi, 0, campi.Length - 2)
                 ' +39 is prepended to every number, so stored numbers must not already carry a

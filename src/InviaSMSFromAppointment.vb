@@ -80,12 +80,12 @@ Public Class InviaSMSFromAppointment
     Private Sub txtMessage_TextChanged(sender As Object, e As EventArgs) Handles txtMessage.TextChanged
         ' Counts characters of the template before placeholders are filled, so the sent text can
         ' be longer or shorter; 160 is one SMS, and the figure goes negative past it.
-        Dim remainingBytes As Integer = 160 - txtMessage.TextLength
+        Dim remainingCharacters As Integer = 160 - txtMessage.TextLength
         ' Only an empty box gives 160, and then the counter is hidden.
-        If remainingBytes = 160 Then
+        If remainingCharacters = 160 Then
             MessageLenght.Visible = False
         Else
-            MessageLenght.Text = "Caratteri rimanenti: " & remainingBytes
+            MessageLenght.Text = "Caratteri rimanenti: " & remainingCharacters
             MessageLenght.Visible = True
         End If
     End Sub
