@@ -41,11 +41,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub SwitchShowWorkTimeOnlyItem1_CheckedChanged(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles SwitchShowWorkTimeOnlyItem1.CheckedChanged
-        Dim switchItem As DevExpress.XtraBars.BarCheckItem = TryCast(SwitchShowWorkTimeOnlyItem1, DevExpress.XtraBars.BarCheckItem)
-
         ' Checked applies the stored working hours to the day, full week and work week views.
         ' Unchecked shows a fixed 07:00–23:00 window in all three views.
-        If switchItem.Checked Then
+        If SwitchShowWorkTimeOnlyItem1.Checked Then
             SchedulerControl.DayView.VisibleTime.Start = My.Settings.StartHourWork
             SchedulerControl.FullWeekView.VisibleTime.Start = My.Settings.StartHourWork
             SchedulerControl.WorkWeekView.VisibleTime.Start = My.Settings.StartHourWork
@@ -90,9 +88,9 @@ Partial Public Class Form1
         ' The switch is reset from the stored setting on every view change, so the persisted
         ' choice wins over an unsaved toggle.
         If My.Settings.ViewOnlyWorkHours Then
-            CType(SwitchShowWorkTimeOnlyItem1, DevExpress.XtraBars.BarCheckItem).Checked = True
+            SwitchShowWorkTimeOnlyItem1.Checked = True
         Else
-            CType(SwitchShowWorkTimeOnlyItem1, DevExpress.XtraBars.BarCheckItem).Checked = False
+            SwitchShowWorkTimeOnlyItem1.Checked = False
         End If
     End Sub
 
@@ -102,7 +100,7 @@ Partial Public Class Form1
         ' The tooltip is only added when the appointment shows no text. {0:g} formats the start as
         ' a short date and time in the current culture.
         If e.ViewInfo.DisplayText = String.Empty Then
-            CType(e.ViewInfo, SelectableIntervalViewInfo).ToolTipText = String.Format("Started at {0:g}", e.ViewInfo.Appointment.Start)
+            e.ViewInfo.ToolTipText = String.Format("Started at {0:g}", e.ViewInfo.Appointment.Start)
         End If
 
     End Sub

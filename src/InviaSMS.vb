@@ -88,8 +88,8 @@ Public Class InviaSMS
                 Dim Nominativo As String = String.Join(",", campi, 0, campi.Length - 2)
                 ' +39 is prepended to every number, so stored numbers must not already carry a
                 ' prefix.
-                Dim Telefono As String = String.Format("+39{0}", campi(campi.Length - 2).Replace(" ", "").ToString)
-                Dim Orario As String = campi(campi.Length - 1).ToString.Replace("ore: ", "")
+                Dim Telefono As String = String.Format("+39{0}", campi(campi.Length - 2).Replace(" ", ""))
+                Dim Orario As String = campi(campi.Length - 1).Replace("ore: ", "")
 
                 Try
                     Dim CorpoMessaggio As String = customTextFromPlaceholder(txtMessage.Text, Nominativo, DateTimePicker1.Value.ToShortDateString, Orario)
