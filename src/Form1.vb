@@ -324,9 +324,9 @@ Partial Public Class Form1
     Private resultAggiornamentiDisponibili As New ResultAvailableLastVersion
 
     Private Sub Notify_Click()
-        Dim OutputPathForms As New FolderBrowserDialog With {.Description = "Seleziona la directory in cui salvare il file di aggiornamento"}
-        OutputPathForms.ShowDialog()
-        Dim NewPath As String = OutputPathForms.SelectedPath
+        Dim OutputFolderDialog As New FolderBrowserDialog With {.Description = "Seleziona la directory in cui salvare il file di aggiornamento"}
+        OutputFolderDialog.ShowDialog()
+        Dim NewPath As String = OutputFolderDialog.SelectedPath
         Try
 
             Dim NomeFile As String = (resultAggiornamentiDisponibili.LinkDownload.Split(New Char() {"/"c})(resultAggiornamentiDisponibili.LinkDownload.Split(New Char() {"/"c}).Length - 1))
